@@ -28,9 +28,13 @@ Partial Public Class Form1
     ''' </summary>
     Private OraCurentaInSecunde As Long
     ''' <summary>
+    ''' Set by the Monitor menu handlers together with the check mark of their menu item.
+    ''' </summary>
+    Private MonitorTimer, MonitorFolderSize, MonitorProcesses, MonitorActionFile As Boolean
+    ''' <summary>
     ''' SAPI voice used by AdvancedTimerEvents to read the message aloud when CheckBox2 is checked.
     ''' </summary>
-    Public voice As SpeechLib.SpVoice
+    Public voice As New SpeechLib.SpVoice
 
     Friend WithEvents TabControl1 As TabControl
     Friend WithEvents GroupBox1 As GroupBox
@@ -497,7 +501,7 @@ Partial Public Class Form1
                                              Form2.CheckBox9.Checked)
     End Sub
 
-    Private Sub Form1_Shown(sender As Object, e As EventArgs)
+    Private Sub Form1_Shown(sender As Object, e As EventArgs) Handles Me.Shown
         ' Depends on LoadForm2Settings having set Form2.CheckBox4 from StartMinimized; the form
         ' hides and the Restore menu item is enabled so it can be shown again.
         If Form2.CheckBox4.Checked = True Then

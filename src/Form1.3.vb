@@ -103,6 +103,53 @@ Partial Public Class Form1
         End If
     End Sub
 
+    ''' <summary>
+    ''' Asks the time server named by the TimeServer option over SNTP (UDP port 123) and returns its
+    ''' time as local time. A server that doesn't answer within five seconds throws.
+    ''' </summary>
+    Public Function GetTime() As Date
+        Dim request(47) As Byte
+        ' Leap indicator 0, version 3, mode 3 (client).
+        request(0) = &H1B
+        Using client As New System.Net.Sockets.UdpClient()
+            client.Client.ReceiveTimeout = 5000
+            client.Connect(GetSetting(My.Application.Info.Title, "Options", "TimeServer", "pool.ntp.org"), 123)
+            client.Send(request, request.Length)
+            Dim server As System.Net.IPEndPoint = Nothing
+            Dim answer() As Byte = client.Receive(server)
+            ' The transmit timestamp: whole seconds since 1900 and their fraction, big-endian.
+            Dim seconds, fraction As Double
+            For i As Integer = 0 To 3
+                seconds = seconds * 256 + answer(40 + i)
+                fraction = fraction * 256 + answer(44 + i)
+            Next
+            Return New Date(1900, 1, 1, 0, 0, 0, DateTimeKind.Utc).AddSeconds(seconds + fraction / 4294967296.0).ToLocalTime()
+        End Using
+    End Function
+
+    ''' <summary>
+    ''' True when the time server and the local clock differ by more than a second. A server that
+    ''' can't be reached is logged and counts as a correct clock.
+    ''' </summary>
+    Public Function WindowsClockIncorrect() As Boolean
+        Try
+            Return Math.Abs((GetTime() - Now).TotalSeconds) > 1
+        Catch ex As Exception
+            WriteLog("The Advanced Timer could not reach the time server: " & ex.Message.ToString.Trim)
+            Return False
+        End Try
+    End Function
+
+    Public Sub SetWindowsClock(time As Date)
+        Try
+            Today = time
+            TimeOfDay = time
+        Catch ex As Exception
+            MsgBox("The Advanced Timer encountered an error!" & vbCrLf & "Can not set the Windows clock.", MsgBoxStyle.Critical, "Error setting the Windows clock")
+            WriteLog("The Advanced Timer encountered an error while trying to set the Windows clock: " & ex.Message.ToString.Trim)
+        End Try
+    End Sub
+
     Private Sub TextBox5_MouseDown(sender As Object, e As MouseEventArgs) Handles TextBox5.MouseDown
         ' Right-clicking the target-size box copies its trimmed text to the clipboard. Empty text
         ' is skipped because Clipboard.SetText throws on an empty string.

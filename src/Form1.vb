@@ -200,7 +200,7 @@ Partial Public Class Form1
     ''' fills the process list and applies Form2 preferences. It then logs the start, checks the
     ''' clean-exit flag, and optionally syncs the clock and reads the action file.
     ''' </summary>
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         'On Form Load
         Dim TipulUserului() As String = Split(My.User.Name, "\")
@@ -633,7 +633,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub VisitZentaLioDesignWebSiteToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles VisitZentaLioDesignWebSiteToolStripMenuItem.Click
+    Private Sub VisitZentaLioDesignWebSiteToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles VisitGarvoNexWebSiteToolStripMenuItem.Click
         ' Opens the product web page with the system's default handler for web addresses.
         Process.Start("https://www.vendor-site.example/products/advanced-timer")
     End Sub
