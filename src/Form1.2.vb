@@ -453,6 +453,19 @@ Partial Public Class Form1
         GetThemAllUnabledTrue = False
     End Sub
 
+    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+        ' A sound action that points to a missing file keeps the timer from starting.
+        If UseTimersActionsInsteadOfWindowsActionsToolStripMenuItem.Checked AndAlso RadioButton5.Checked AndAlso Not AreTheFilesThere() Then Exit Sub
+        If RadioButton8.Checked Then
+            ToolStripSeparator2.Visible = True
+            ToolStripProgressBar2.Visible = True
+        End If
+        If CheckBox2.Checked Then voice.Speak(CStr(Now))
+        GetThemAllUnabled()
+        WriteLog("Timer set by user")
+        Timer1.Enabled = True
+    End Sub
+
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
         ' Timer1 is stopped first so no tick can run between the reset steps; the counter and bar
         ' are zeroed so the next countdown starts from the beginning.

@@ -228,7 +228,7 @@ Partial Public Class Form1
         LogMeOffNow()
     End Sub
 
-    Private Sub ExitTimerToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ExitTimerToolStripMenuItem.Click
+    Private Sub ExitTimerToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ExitTimerToolStripMenuItem.Click, ExitToolStripMenuItem.Click
         ' CloseTimer runs before the form closes, so any timer cleanup happens while the form
         ' still exists.
         CloseTimer()

@@ -145,7 +145,15 @@ Partial Public Class Form1
     End Sub
 
     Private Sub RegisterYourCopyToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles RegisterYourCopyToolStripMenuItem.Click
+        Form5.ShowDialog()
+    End Sub
 
+    Private Sub SettingsToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles SettingsToolStripMenuItem.Click
+        Form2.ShowDialog()
+    End Sub
+
+    Private Sub RestoreToolStripMenuItem_Click(sender As Object, e As System.EventArgs) Handles RestoreToolStripMenuItem.Click
+        NotifyIcon1_MouseDoubleClick(sender, Nothing)
     End Sub
 
 

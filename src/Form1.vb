@@ -225,6 +225,8 @@ Partial Public Class Form1
         GetProcessListToMe()
 
         RestoreToolStripMenuItem.Enabled = False
+        ' Form5 stores False here once the copy is registered.
+        RegisterYourCopyToolStripMenuItem.Visible = GetSetting(My.Application.Info.Title, "Settings", "ShowRegMenu", "True") <> "False"
         ' Form2.CheckBox9 switches tooltips off on both forms at once.
         If Form2.CheckBox9.Checked Then
             ToolTip1.Active = False
