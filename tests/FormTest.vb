@@ -94,6 +94,15 @@ Public MustInherit Class FormTest
         Return file
     End Function
 
+    ''' <summary>A script that stands first on the PATH under that name, for this test only.</summary>
+    Protected Sub OnPath(name As String, body As String)
+        Script(name, body)
+        If SavedPath Is Nothing Then SavedPath = Environment.GetEnvironmentVariable("PATH")
+        Environment.SetEnvironmentVariable("PATH", Work & ":" & SavedPath)
+    End Sub
+
+    Private SavedPath As String
+
     ''' <summary>Waits up to five seconds, pumping messages, for a file that a child process writes.</summary>
     Protected Shared Function WaitForFile(file As String) As String
         Dim limit As Date = Now.AddSeconds(5)
@@ -116,6 +125,7 @@ Public MustInherit Class FormTest
     Public Overridable Sub Dispose() Implements IDisposable.Dispose
         RemoveHandler Application.ThreadException, AddressOf Failed
         Closer.Dispose()
+        If SavedPath IsNot Nothing Then Environment.SetEnvironmentVariable("PATH", SavedPath)
         Advanced_Timer.My.MyProject.Forms.Form1 = Nothing
         Advanced_Timer.My.MyProject.Forms.Form2 = Nothing
         ' A handler that threw fails the test.

@@ -82,8 +82,7 @@ Public Class TimerTests
     <Fact>
     Public Sub MessageWithTalkIsSpokenThenShown()
         Dim spoken As String = Path.Combine(Work, "spoken")
-        Script("espeak-ng", "cat > " & spoken)
-        Environment.SetEnvironmentVariable("PATH", Work & ":" & Environment.GetEnvironmentVariable("PATH"))
+        OnPath("espeak-ng", "cat > " & spoken)
         Dim form = StartForm1()
         ShowMessage(form, "  Tea is ready ")
         form.CheckBox2.Checked = True
