@@ -79,11 +79,21 @@ Public MustInherit Class FormTest
         Raise(form, "Timer1_Tick")
     End Sub
 
-    ''' <summary>Switches to the timer's actions and picks the message action.</summary>
-    Protected Shared Sub ShowMessage(form As Form1, text As String)
+    ''' <summary>Switches to the timer's actions and picks one of them.</summary>
+    Protected Shared Sub UseTimerAction(form As Form1, action As RadioButton)
         If Not form.UseTimersActionsInsteadOfWindowsActionsToolStripMenuItem.Checked Then form.UseTimersActionsInsteadOfWindowsActionsToolStripMenuItem.PerformClick()
-        form.RadioButton4.Checked = True
+        action.Checked = True
+    End Sub
+
+    Protected Shared Sub ShowMessage(form As Form1, text As String)
+        UseTimerAction(form, form.RadioButton4)
         form.TextBox1.Text = text
+    End Sub
+
+    ''' <summary>Delay mode, acting after that many ticks.</summary>
+    Protected Shared Sub Delay(form As Form1, seconds As Integer)
+        form.RadioButton8.Checked = True
+        form.NumericUpDown3.Value = seconds
     End Sub
 
     ''' <summary>An executable shell script in this test's folder.</summary>

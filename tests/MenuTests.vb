@@ -123,8 +123,7 @@ Public Class MenuTests
     <Fact>
     Public Sub AttachRunsTheProgramWaitsForItThenActs()
         Dim form = StartForm1()
-        form.UseTimersActionsInsteadOfWindowsActionsToolStripMenuItem.PerformClick()
-        form.RadioButton6.Checked = True
+        UseTimerAction(form, form.RadioButton6)
         form.TextBox3.Text = Script("after.sh", "ls " & Path.Combine(Work, "attached") & " > " & Path.Combine(Work, "after"))
         PickFile(form.OpenFileDialog1, Script("attached.sh", "sleep 1; touch " & Path.Combine(Work, "attached")))
         form.AttachTimerToProcessToolStripMenuItem.PerformClick()

@@ -19,8 +19,7 @@ Public Class TimerTests
     <Fact>
     Public Sub SetTimerRefusesASoundFileThatIsMissing()
         Dim form = StartForm1()
-        form.UseTimersActionsInsteadOfWindowsActionsToolStripMenuItem.PerformClick()
-        form.RadioButton5.Checked = True
+        UseTimerAction(form, form.RadioButton5)
         form.TextBox2.Text = Path.Combine(Work, "missing.wav")
         form.Button1.PerformClick()
         Assert.False(form.Timer1.Enabled)
@@ -61,11 +60,9 @@ Public Class TimerTests
     <Fact>
     Public Sub DelayModeRunsTheFileAfterItsTicksAndUnlocksTheInputs()
         Dim form = StartForm1()
-        form.UseTimersActionsInsteadOfWindowsActionsToolStripMenuItem.PerformClick()
-        form.RadioButton6.Checked = True
+        UseTimerAction(form, form.RadioButton6)
         form.TextBox3.Text = Script("done.sh", "touch " & Path.Combine(Work, "done"))
-        form.RadioButton8.Checked = True
-        form.NumericUpDown3.Value = 3
+        Delay(form, 3)
         form.Button1.PerformClick()
         Assert.True(form.ToolStripProgressBar2.Visible)
         Tick(form)
@@ -86,8 +83,7 @@ Public Class TimerTests
         Dim form = StartForm1()
         ShowMessage(form, "  Tea is ready ")
         form.CheckBox2.Checked = True
-        form.NumericUpDown3.Value = 1
-        form.RadioButton8.Checked = True
+        Delay(form, 1)
         Tick(form)
         Assert.Equal("Tea is ready", WaitForFile(spoken).Trim())
         Assert.Equal({"Advanced Timer Alert!"}, Boxes)
@@ -114,11 +110,9 @@ Public Class TimerTests
             writer.Write(data)
         End Using
         Dim form = StartForm1()
-        form.UseTimersActionsInsteadOfWindowsActionsToolStripMenuItem.PerformClick()
-        form.RadioButton5.Checked = True
+        UseTimerAction(form, form.RadioButton5)
         form.TextBox2.Text = wave
-        form.NumericUpDown3.Value = 1
-        form.RadioButton8.Checked = True
+        Delay(form, 1)
         form.Button1.PerformClick()
         Tick(form)
         Assert.Contains("Action Performed: Playing a WAVE File = " & wave, Log())
@@ -130,13 +124,11 @@ Public Class TimerTests
     <InlineData(True, "one two")>
     Public Sub RunActionStartsTheFileWithOrWithoutArguments(withArguments As Boolean, expected As String)
         Dim form = StartForm1()
-        form.UseTimersActionsInsteadOfWindowsActionsToolStripMenuItem.PerformClick()
-        form.RadioButton6.Checked = True
+        UseTimerAction(form, form.RadioButton6)
         form.TextBox3.Text = Script("args.sh", "echo ""$*"" > " & Path.Combine(Work, "args"))
         form.CheckBox3.Checked = withArguments
         form.TextBox10.Text = "one two"
-        form.NumericUpDown3.Value = 1
-        form.RadioButton8.Checked = True
+        Delay(form, 1)
         Tick(form)
         Assert.Equal(expected, WaitForFile(Path.Combine(Work, "args")).Trim())
         Assert.Contains("Action Performed: Launching a file = " & form.TextBox3.Text, Log())
@@ -148,10 +140,8 @@ Public Class TimerTests
     <InlineData(6, "Error Launching a file: No process to run!")>
     Public Sub EmptyActionBoxStopsTheTimer(action As Integer, logLine As String)
         Dim form = StartForm1()
-        form.UseTimersActionsInsteadOfWindowsActionsToolStripMenuItem.PerformClick()
-        CType(form.GroupBox3.Controls("RadioButton" & action), RadioButton).Checked = True
-        form.NumericUpDown3.Value = 1
-        form.RadioButton8.Checked = True
+        UseTimerAction(form, CType(form.GroupBox3.Controls("RadioButton" & action), RadioButton))
+        Delay(form, 1)
         form.Timer1.Enabled = True
         Tick(form)
         Assert.False(form.Timer1.Enabled)
