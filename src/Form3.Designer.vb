@@ -76,7 +76,6 @@ Partial Class Form3
         '
         'Button1
         '
-        Me.Button1.DialogResult = System.Windows.Forms.DialogResult.OK
         Me.Button1.Location = New System.Drawing.Point(299, 141)
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(95, 28)

@@ -208,10 +208,9 @@ Public Class MonitorTests
 
     <Fact>
     Public Sub ActionFileAtAUrlIsDownloadedOnTheTick()
-        Dim port As Integer
         Dim free As New Sockets.TcpListener(IPAddress.Loopback, 0)
         free.Start()
-        port = CType(free.LocalEndpoint, IPEndPoint).Port
+        Dim port As Integer = CType(free.LocalEndpoint, IPEndPoint).Port
         free.Stop()
         Dim body As Byte() = File.ReadAllBytes(DoActionFile("served.xml", "True"))
         Using server As New HttpListener()
