@@ -53,10 +53,13 @@ Public Class MenuTests
         Assert.Null(GetAllSettings(Title, "Options"))
     End Sub
 
-    ''' <summary>Answers one SNTP request on 127.0.0.1 with this machine's time moved by offset.</summary>
+    ''' <summary>
+    ''' Answers one SNTP request on 127.0.0.2, a loopback address of the tests' own, with this
+    ''' machine's time moved by offset.
+    ''' </summary>
     Private Shared Sub ServeTime(offset As TimeSpan)
-        SaveSetting(Title, "Options", "TimeServer", "127.0.0.1")
-        Dim server As New Sockets.UdpClient(New IPEndPoint(IPAddress.Loopback, 123))
+        SaveSetting(Title, "Options", "TimeServer", "127.0.0.2")
+        Dim server As New Sockets.UdpClient(New IPEndPoint(IPAddress.Parse("127.0.0.2"), 123))
         Threading.Tasks.Task.Run(Sub()
                                      Using server
                                          Dim client As IPEndPoint = Nothing
@@ -96,6 +99,7 @@ Public Class MenuTests
         Assert.False(form.WindowsClockIncorrect())
         ServeTime(TimeSpan.FromHours(1))
         Assert.True(form.WindowsClockIncorrect())
+        SaveSetting(Title, "Options", "TimeServer", "127.0.0.3")
         Assert.False(form.WindowsClockIncorrect())
         Assert.Contains("could not reach the time server", Log())
     End Sub
