@@ -460,7 +460,6 @@ Partial Public Class Form1
             ToolStripSeparator2.Visible = True
             ToolStripProgressBar2.Visible = True
         End If
-        If CheckBox2.Checked Then voice.Speak(CStr(Now))
         GetThemAllUnabled()
         WriteLog("Timer set by user")
         Timer1.Enabled = True

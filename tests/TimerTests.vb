@@ -79,11 +79,12 @@ Public Class TimerTests
     <Fact>
     Public Sub MessageWithTalkIsSpokenThenShown()
         Dim spoken As String = Path.Combine(Work, "spoken")
-        OnPath("espeak-ng", "cat > " & spoken)
+        OnPath("espeak-ng", "cat >> " & spoken)
         Dim form = StartForm1()
         ShowMessage(form, "  Tea is ready ")
         form.CheckBox2.Checked = True
         Delay(form, 1)
+        form.Button1.PerformClick()
         Tick(form)
         Assert.Equal("Tea is ready", WaitForFile(spoken).Trim())
         Assert.Equal({"Advanced Timer Alert!"}, Boxes)
