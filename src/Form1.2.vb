@@ -12,6 +12,10 @@ Partial Public Class Form1
     ''' </summary>
     Private OraSetata As Date
     ''' <summary>
+    ''' Time of the previous set-time call of SetMeOnTime, or of Set Timer before the first one.
+    ''' </summary>
+    Private LastTimeCheck As Date
+    ''' <summary>
     ''' Countdown length in seconds, recomputed from the three NumericUpDown values on every
     ''' countdown call.
     ''' </summary>
@@ -118,12 +122,15 @@ Partial Public Class Form1
                 OraSetata = DateTimePicker2.Text
             End If
 
-            ' Both values are joined as text and compared with CStr(Date.Now), so the action runs
-            ' only on a call made while the current time's text equals the target exactly, down to
-            ' the second.
-            If DateSetata & " " & OraSetata = CStr(Date.Now) Then
+            ' Both values are joined into the target, and the action runs on the first call made at
+            ' or after it since the previous call (or Set Timer), so a late or skipped tick still
+            ' reaches it, while a target that had already passed is not acted on.
+            Dim target As Date = CDate(DateSetata & " " & OraSetata)
+            Dim checkedAt As Date = Date.Now
+            If LastTimeCheck < target AndAlso target <= checkedAt Then
                 AdvancedTimerEvents()
             End If
+            LastTimeCheck = checkedAt
 
         End If
 
@@ -462,6 +469,7 @@ Partial Public Class Form1
         End If
         GetThemAllUnabled()
         WriteLog("Timer set by user")
+        LastTimeCheck = Date.Now
         Timer1.Enabled = True
     End Sub
 

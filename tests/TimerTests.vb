@@ -37,15 +37,21 @@ Public Class TimerTests
         Assert.True(form.GroupBox3.Enabled)
     End Sub
 
-    <Fact>
-    Public Sub DateAndTimeModeActsOnTheTickAtTheSetTimeAndNotBefore()
+    ''' <summary>Form1 set to show a message today at target.</summary>
+    Private Function SetTimerAt(target As Date) As Form1
         Dim form = StartForm1()
         ShowMessage(form, "Time is up")
         form.RadioButton7.Checked = True
         form.DateTimePicker1.Checked = False
-        Dim target As Date = Now.AddSeconds(2)
         form.DateTimePicker2.Value = target
         form.Button1.PerformClick()
+        Return form
+    End Function
+
+    <Fact>
+    Public Sub DateAndTimeModeActsOnTheTickAtTheSetTimeAndNotBefore()
+        Dim target As Date = Now.AddSeconds(2)
+        Dim form = SetTimerAt(target)
         Tick(form)
         Assert.Empty(Boxes)
         Do While Boxes.Count = 0 AndAlso Now < target.AddSeconds(2)
@@ -55,6 +61,15 @@ Public Class TimerTests
         Assert.True(Now >= target.AddMilliseconds(-target.Millisecond))
         Assert.Equal({"Advanced Timer Alert!"}, Boxes)
         Assert.Contains("Action performed: Display a Message = Time is up", Log())
+    End Sub
+
+    <Fact>
+    Public Sub DateAndTimeModeActsOnALateTickThatSkippedTheSetSecond()
+        Dim target As Date = Now.AddSeconds(1)
+        Dim form = SetTimerAt(target)
+        Threading.Thread.Sleep(target.AddSeconds(1) - Now)
+        Tick(form)
+        Assert.Equal({"Advanced Timer Alert!"}, Boxes)
     End Sub
 
     <Fact>
