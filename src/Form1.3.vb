@@ -263,10 +263,25 @@ Partial Public Class Form1
             GetThemAllUnabled()
             WindowState = FormWindowState.Minimized
             ContextMenuStrip1.Enabled = False
-            Dim attachedProcess As Process = Process.Start(startInfo)
-            ' WaitForExit with no timeout blocks the UI thread until the started process ends, and
-            ' the form stays unresponsive until then. As a result HasExited is always True
-            ' afterwards, and the controls are re-enabled and AdvancedTimerEvents runs.
+            Dim attachedProcess As Process
+            Try
+                attachedProcess = Process.Start(startInfo)
+            Catch ex As System.ComponentModel.Win32Exception
+                ' A file that cannot be started gives the window, its controls and the context
+                ' menu back.
+                GetThemAllEnabled()
+                ContextMenuStrip1.Enabled = True
+                WindowState = FormWindowState.Normal
+                MsgBox(ex.Message, MsgBoxStyle.Critical, "Error Detected")
+                WriteLog("Advanced Timer could not start the process " & OpenFileDialog1.FileName & ": " & ex.Message)
+                Exit Sub
+            End Try
+            ' The redirected output is read to its end, so a program that writes more than the pipe
+            ' holds is not left waiting for a reader. WaitForExit with no timeout then blocks the UI
+            ' thread until the started process ends, and the form stays unresponsive until then.
+            ' As a result HasExited is always True afterwards, and the controls are re-enabled and
+            ' AdvancedTimerEvents runs.
+            attachedProcess.StandardOutput.ReadToEnd()
             attachedProcess.WaitForExit()
             If attachedProcess.HasExited Then
                 GetThemAllEnabled()

@@ -124,16 +124,32 @@ Public Class MenuTests
         Assert.Contains("No file to launch.", Log())
     End Sub
 
+    ''' <summary>The attached program writes more than a pipe holds before it ends.</summary>
     <Fact>
     Public Sub AttachRunsTheProgramWaitsForItThenActs()
         Dim form = StartForm1()
         UseTimerAction(form, form.RadioButton6)
         form.TextBox3.Text = Script("after.sh", "ls " & Path.Combine(Work, "attached") & " > " & Path.Combine(Work, "after"))
-        PickFile(form.OpenFileDialog1, Script("attached.sh", "sleep 1; touch " & Path.Combine(Work, "attached")))
+        PickFile(form.OpenFileDialog1, Script("attached.sh", "sleep 1; timeout 5 seq 100000 && touch " & Path.Combine(Work, "attached")))
         form.AttachTimerToProcessToolStripMenuItem.PerformClick()
         Assert.Equal({"Advanced Timer Attached"}, Boxes)
         Assert.Contains("attached", WaitForFile(Path.Combine(Work, "after")))
         Assert.True(form.Button1.Enabled)
+    End Sub
+
+    <Fact>
+    Public Sub AttachToAFileThatCannotStartGivesTheWindowBack()
+        Dim form = StartForm1()
+        UseTimerAction(form, form.RadioButton6)
+        Dim notAProgram As String = Path.Combine(Work, "notes.txt")
+        File.WriteAllText(notAProgram, "")
+        PickFile(form.OpenFileDialog1, notAProgram)
+        form.AttachTimerToProcessToolStripMenuItem.PerformClick()
+        Assert.Equal({"Advanced Timer Attached", "Error Detected"}, Boxes)
+        Assert.True(form.Button1.Enabled)
+        Assert.True(form.ContextMenuStrip1.Enabled)
+        Assert.Equal(FormWindowState.Normal, form.WindowState)
+        Assert.Contains("Advanced Timer could not start the process " & notAProgram, Log())
     End Sub
 
     <Fact>
