@@ -45,18 +45,24 @@ Partial Public Class Form1
                 ' "actions.txt" is refused.
                 If LCase(Path.GetExtension(TextBox9.Text.Trim)) = ".xml" Then
                     Dim FileName As String = TextBox9.Text.Trim()
-                    Dim reader As New XmlTextReader(FileName)
-                    ' With the resolver cleared, the reader does not fetch external resources that
-                    ' the file refers to.
-                    reader.XmlResolver = Nothing
-                    ' Every actnow element overwrites Label16, so when the file holds several of
-                    ' them, the last one's text is what remains.
-                    Do While reader.Read()
-                        If reader.Name = "actnow" AndAlso reader.NodeType = XmlNodeType.Element Then
-                            Label16.Text = reader.ReadString
-                        End If
-                    Loop
-                    reader.Close()
+                    ' The reader is closed however the read ends; malformed XML is logged, and
+                    ' Label16 keeps what was read before the error.
+                    Try
+                        Using reader As New XmlTextReader(FileName)
+                            ' With the resolver cleared, the reader does not fetch external resources that
+                            ' the file refers to.
+                            reader.XmlResolver = Nothing
+                            ' Every actnow element overwrites Label16, so when the file holds several of
+                            ' them, the last one's text is what remains.
+                            Do While reader.Read()
+                                If reader.Name = "actnow" AndAlso reader.NodeType = XmlNodeType.Element Then
+                                    Label16.Text = reader.ReadString
+                                End If
+                            Loop
+                        End Using
+                    Catch ex As XmlException
+                        WriteLog("Error: DoAction file is not valid XML: " & ex.Message)
+                    End Try
                 Else
                     MsgBox("The file you specified is not an .XML file!", MsgBoxStyle.Exclamation, "XML File Error")
                     WriteLog("The file you specified is not an .XML file!")
@@ -88,14 +94,14 @@ Partial Public Class Form1
                         ' XML is logged, and Label16 keeps its previous value.
                         My.Computer.Network.DownloadFile(TextBox8.Text.Trim, My.Application.Info.DirectoryPath & "\syterio_doaction.xml")
                         Dim FileName As String = My.Application.Info.DirectoryPath & "\syterio_doaction.xml"
-                        Dim reader As New XmlTextReader(FileName)
-                        reader.XmlResolver = Nothing
-                        Do While reader.Read()
-                            If reader.Name = "actnow" AndAlso reader.NodeType = XmlNodeType.Element Then
-                                Label16.Text = reader.ReadString
-                            End If
-                        Loop
-                        reader.Close()
+                        Using reader As New XmlTextReader(FileName)
+                            reader.XmlResolver = Nothing
+                            Do While reader.Read()
+                                If reader.Name = "actnow" AndAlso reader.NodeType = XmlNodeType.Element Then
+                                    Label16.Text = reader.ReadString
+                                End If
+                            Loop
+                        End Using
                     Catch ioex As Exception
                         WriteLog("An error occured while trying to download a remote SYTERIO_DoAction.XML file. The error reported by Advanced Timer is as follows: " & ioex.Message.ToString.Trim)
                     End Try
@@ -104,14 +110,14 @@ Partial Public Class Form1
                     Try
                         My.Computer.Network.DownloadFile(TextBox8.Text.Trim, My.Application.Info.DirectoryPath & "\syterio_doaction.xml")
                         Dim FileName As String = My.Application.Info.DirectoryPath & "\syterio_doaction.xml"
-                        Dim reader As New XmlTextReader(FileName)
-                        reader.XmlResolver = Nothing
-                        Do While reader.Read()
-                            If reader.Name = "actnow" AndAlso reader.NodeType = XmlNodeType.Element Then
-                                Label16.Text = reader.ReadString
-                            End If
-                        Loop
-                        reader.Close()
+                        Using reader As New XmlTextReader(FileName)
+                            reader.XmlResolver = Nothing
+                            Do While reader.Read()
+                                If reader.Name = "actnow" AndAlso reader.NodeType = XmlNodeType.Element Then
+                                    Label16.Text = reader.ReadString
+                                End If
+                            Loop
+                        End Using
                     Catch ex As Exception
                         WriteLog("An error occured while trying to download a remote SYTERIO_DoAction.XML file. The error reported by Advanced Timer is as follows: " & ex.Message.ToString.Trim)
                         ' Only this branch marks the window title, and each failure appends

@@ -206,28 +206,66 @@ Public Class MonitorTests
         Assert.Equal("True", form.Label16.Text)
     End Sub
 
-    <Fact>
-    Public Sub ActionFileAtAUrlIsDownloadedOnTheTick()
+    ''' <summary>Answers that many requests with body, on a free port of 127.0.0.1.</summary>
+    Private Shared Function Serve(body As Byte(), requests As Integer) As HttpListener
         Dim free As New Sockets.TcpListener(IPAddress.Loopback, 0)
         free.Start()
         Dim port As Integer = CType(free.LocalEndpoint, IPEndPoint).Port
         free.Stop()
-        Dim body As Byte() = File.ReadAllBytes(DoActionFile("served.xml", "True"))
-        Using server As New HttpListener()
-            server.Prefixes.Add("http://127.0.0.1:" & port & "/")
-            server.Start()
-            server.BeginGetContext(Sub(result)
-                                       Dim context = server.EndGetContext(result)
-                                       context.Response.OutputStream.Write(body, 0, body.Length)
-                                       context.Response.Close()
-                                   End Sub, Nothing)
+        Dim server As New HttpListener()
+        server.Prefixes.Add("http://127.0.0.1:" & port & "/")
+        server.Start()
+        Dim left As Integer = requests
+        Dim answer As AsyncCallback = Nothing
+        answer = Sub(result)
+                     Dim context = server.EndGetContext(result)
+                     context.Response.OutputStream.Write(body, 0, body.Length)
+                     context.Response.Close()
+                     left -= 1
+                     If left > 0 Then server.BeginGetContext(answer, Nothing)
+                 End Sub
+        server.BeginGetContext(answer, Nothing)
+        Return server
+    End Function
+
+    <Fact>
+    Public Sub ActionFileAtAUrlIsDownloadedOnTheTick()
+        Dim url As String
+        Using server = Serve(File.ReadAllBytes(DoActionFile("served.xml", "True")), 1)
+            url = server.Prefixes.First() & "doaction.xml"
             Dim form = Watch("MonitorTheActionFileToolStripMenuItem")
             form.RadioButton18.Checked = True
-            form.TextBox8.Text = "http://127.0.0.1:" & port & "/doaction.xml"
+            form.TextBox8.Text = url
             form.ComboBox1.SelectedItem = "True"
             Tick(form)
         End Using
         Assert.Equal({Alert}, Boxes)
-        Assert.Contains("Trying to download the new DoAction file from http://127.0.0.1:" & port, Log())
+        Assert.Contains("Trying to download the new DoAction file from " & url, Log())
     End Sub
+
+    ''' <summary>
+    ''' The first tick downloads into a new file, the second deletes and replaces it; neither leaves
+    ''' the file open.
+    ''' </summary>
+    <Fact>
+    Public Sub MalformedActionFileAtAUrlIsLoggedAndClosed()
+        Dim downloaded As String = Path.Combine(Path.GetDirectoryName(GetType(Form1).Assembly.Location), "syterio_doaction.xml")
+        File.Delete(downloaded)
+        Using server = Serve(Text.Encoding.ASCII.GetBytes("<resources><actnow>True</act"), 2)
+            Dim form = Watch("MonitorTheActionFileToolStripMenuItem")
+            form.RadioButton18.Checked = True
+            form.TextBox8.Text = server.Prefixes.First() & "doaction.xml"
+            For Each attempt In {1, 2}
+                Tick(form)
+                Assert.DoesNotContain(downloaded, OpenFiles())
+            Next
+        End Using
+        Assert.Contains("An error occured while trying to download a remote SYTERIO_DoAction.XML file.", Log())
+    End Sub
+
+    ''' <summary>The files this process holds open, as ls lists them.</summary>
+    Private Shared Function OpenFiles() As String
+        Dim ls As Process = Process.Start(New ProcessStartInfo("ls", "-l /proc/" & Process.GetCurrentProcess().Id & "/fd") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Return ls.StandardOutput.ReadToEnd()
+    End Function
 End Class
