@@ -255,8 +255,9 @@ Partial Public Class Form1
                    "The previous settings were not saved." & vbNewLine & _
                    "Advanced Timer will set the timer to the last saved settings.", MsgBoxStyle.Critical, _
                    "Advanced Timer Safe Mode")
-            ' Resetting the flag to True means the notice is shown once for that missed exit.
-            SaveSetting(My.Application.Info.Title, "Info", "SecuOff", CStr(True))
+            ' As on a normal start, the flag is set to False for this session, so the notice is
+            ' shown once for that missed exit and again only if this session misses CloseTimer too.
+            SaveSetting(My.Application.Info.Title, "Info", "SecuOff", CStr(False))
             WriteLog("Advanced Timer started in Safe Mode")
             Text = "Advanced Timer v" & String.Format("{0}", My.Application.Info.Version.ToString) & " [Safe Mode]"
         Else

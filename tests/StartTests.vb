@@ -36,6 +36,7 @@ Public Class StartTests
         Assert.EndsWith(" [Safe Mode]", form.Text)
         Assert.Equal({"Advanced Timer Safe Mode"}, Boxes)
         Assert.Contains("Advanced Timer started in Safe Mode", Log())
+        form.CloseTimer()
         Advanced_Timer.My.MyProject.Forms.Form1 = Nothing
         Assert.DoesNotContain("Safe Mode", StartForm1().Text)
         Assert.Single(Boxes)
