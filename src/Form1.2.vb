@@ -220,9 +220,10 @@ Partial Public Class Form1
                     If CheckBox3.Checked = True Then
                         Dim proc As System.Diagnostics.Process
                         proc = System.Diagnostics.Process.Start(TextBox3.Text.Trim, TextBox10.Text.Trim)
+                        proc?.Dispose()
 
                     ElseIf CheckBox3.Checked = False Then
-                        System.Diagnostics.Process.Start(TextBox3.Text.Trim)
+                        System.Diagnostics.Process.Start(TextBox3.Text.Trim)?.Dispose()
                     End If
                     WriteLog("Action Performed: Launching a file = " & TextBox3.Text.Trim)
                     CallThemAllBecauseItsDone()
@@ -364,9 +365,10 @@ Partial Public Class Form1
                     ' whose second or third field is "report".
                     Dim fileNo As String = Path.GetFileNameWithoutExtension(TextBox7.Text.Trim)
                     If fileNo = tokensCurentItem(1).Trim Or fileNo = tokensCurentItem(2).Trim Then
-                        ' The loop keeps going after a match, so several matching items run the
-                        ' action several times in one call.
+                        ' The loop ends at the first match, so several matching items run the
+                        ' action once.
                         AdvancedTimerEvents()
+                        Exit For
                     End If
                 Next
 
@@ -457,6 +459,7 @@ Partial Public Class Form1
         HelpToolStripMenuItem.Enabled = True
         ViewLogFileToolStripMenuItem.Enabled = True
         TabControl1.Enabled = True
+        GroupBox11.Visible = RadioButton6.Checked
         GetThemAllUnabledTrue = False
     End Sub
 

@@ -245,7 +245,7 @@ Partial Public Class Form1
             Exit Sub
         End If
         OpenFileDialog1.DefaultExt = "EXE"
-        OpenFileDialog1.Filter = "Executable File (*.exe)|*.exe|Command File (*.com)|*com"
+        OpenFileDialog1.Filter = "Executable File (*.exe)|*.exe|Command File (*.com)|*.com"
         OpenFileDialog1.Title = "Pick Process to Attach Timer to"
         If OpenFileDialog1.ShowDialog() = DialogResult.OK AndAlso OpenFileDialog1.FileName.Trim <> "" Then
             Dim startInfo As New ProcessStartInfo(OpenFileDialog1.FileName)

@@ -312,7 +312,8 @@ Partial Class Form1
         '
         Me.VisitGarvoNexWebSiteToolStripMenuItem.Image = Global.Advanced_Timer.My.Resources.Resources.Globe_Connected
         Me.VisitGarvoNexWebSiteToolStripMenuItem.Name = "VisitGarvoNexWebSiteToolStripMenuItem"
-        Me.VisitGarvoNexWebSiteToolStripMenuItem.ShortcutKeys = System.Windows.Forms.Keys.F1
+        Me.VisitGarvoNexWebSiteToolStripMenuItem.ShortcutKeys = CType(((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.Shift) _
+            Or System.Windows.Forms.Keys.F1), System.Windows.Forms.Keys)
         Me.VisitGarvoNexWebSiteToolStripMenuItem.Size = New System.Drawing.Size(206, 22)
         Me.VisitGarvoNexWebSiteToolStripMenuItem.Text = "&Help (Online)"
         Me.VisitGarvoNexWebSiteToolStripMenuItem.ToolTipText = "Ctrl+Shift+F1"

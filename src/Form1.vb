@@ -436,10 +436,10 @@ Partial Public Class Form1
 
     Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
 
-        ' The dialog's result is not checked, so whatever path the dialog holds is copied whether
-        ' the user confirms or cancels.
-        FolderBrowserDialog1.ShowDialog()
-        TextBox4.Text = FolderBrowserDialog1.SelectedPath
+        ' Only a confirmed choice replaces the path; cancelling leaves TextBox4 as it was.
+        If FolderBrowserDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            TextBox4.Text = FolderBrowserDialog1.SelectedPath
+        End If
         If TextBox4.Text.Trim <> "" Then
             Label7.Text = "Folder Size: " & CStr(GetFolderSize(TextBox4.Text, True)) & " Bytes"
         End If
