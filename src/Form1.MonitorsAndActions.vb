@@ -6,11 +6,11 @@ Partial Public Class Form1
     ''' Target date for the set-time mode, taken from DateTimePicker1 or from today's date on each
     ''' call of SetMeOnTime.
     ''' </summary>
-    Private DateSetata As Date
+    Private TargetDate As Date
     ''' <summary>
     ''' Target time for the set-time mode, always read from DateTimePicker2.
     ''' </summary>
-    Private OraSetata As Date
+    Private TargetTime As Date
     ''' <summary>
     ''' Time of the previous set-time call of SetMeOnTime, or of Set Timer before the first one.
     ''' </summary>
@@ -19,7 +19,7 @@ Partial Public Class Form1
     ''' Countdown length in seconds, recomputed from the three NumericUpDown values on every
     ''' countdown call.
     ''' </summary>
-    Private TimpScursInSecunde As Long
+    Private CountdownSeconds As Long
 
     ''' <summary>
     ''' Set True by GetThemAllUnabled and False by GetThemAllEnabled, so other code can tell whether
@@ -30,7 +30,7 @@ Partial Public Class Form1
     ''' Number of countdown calls counted so far; Button2 and the missing-file path in
     ''' SetMeOnProcess reset it to 0 so the next countdown starts fresh.
     ''' </summary>
-    Private OraCurentaInSecunde As Long
+    Private ElapsedSeconds As Long
     ''' <summary>
     ''' Set by the Monitor menu handlers together with the check mark of their menu item.
     ''' </summary>
@@ -110,22 +110,22 @@ Partial Public Class Form1
             If DateTimePicker1.Checked = True Then
                 ' The picker text is converted to Date implicitly, using the current culture's
                 ' format.
-                DateSetata = DateTimePicker1.Text
-                OraSetata = DateTimePicker2.Text
+                TargetDate = DateTimePicker1.Text
+                TargetTime = DateTimePicker2.Text
             Else
                 ' Date.Now is turned into text and split on spaces, and token 0 is kept as the
                 ' date part, so with the date box unchecked the target always falls on the current
                 ' day.
                 Dim dateandtime As String = Date.Now
                 Dim tokens() As String = dateandtime.Split(New Char() {" "c})
-                DateSetata = tokens(0)
-                OraSetata = DateTimePicker2.Text
+                TargetDate = tokens(0)
+                TargetTime = DateTimePicker2.Text
             End If
 
             ' Both values are joined into the target, and the action runs on the first call made at
             ' or after it since the previous call (or Set Timer), so a late or skipped tick still
             ' reaches it, while a target that had already passed is not acted on.
-            Dim target As Date = CDate(DateSetata & " " & OraSetata)
+            Dim target As Date = CDate(TargetDate & " " & TargetTime)
             Dim checkedAt As Date = Date.Now
             If LastTimeCheck < target AndAlso target <= checkedAt Then
                 AdvancedTimerEvents()
@@ -142,12 +142,12 @@ Partial Public Class Form1
             NumericUpDown3.Refresh()
             ' Hours, minutes and seconds are folded into seconds; e.g. 1 h, 2 min, 3 s gives 3 +
             ' 2*60 + 1*3600 = 3723.
-            TimpScursInSecunde = (Convert.ToInt64(NumericUpDown3.Value) + (Convert.ToInt64(NumericUpDown2.Value) * 60) +
+            CountdownSeconds = (Convert.ToInt64(NumericUpDown3.Value) + (Convert.ToInt64(NumericUpDown2.Value) * 60) +
                                   (Convert.ToInt64(NumericUpDown1.Value) * 3600))
             ' Maximum is set from the recomputed total on every call, and the bar then advances
             ' one step per call.
-            ToolStripProgressBar2.Maximum = TimpScursInSecunde
-            OraCurentaInSecunde = OraCurentaInSecunde + 1
+            ToolStripProgressBar2.Maximum = CountdownSeconds
+            ElapsedSeconds = ElapsedSeconds + 1
             ' The guard keeps Value from passing Maximum, which the progress bar would reject with
             ' an exception.
             If ToolStripProgressBar2.Value < ToolStripProgressBar2.Maximum Then
@@ -155,7 +155,7 @@ Partial Public Class Form1
             End If
             ' The timer is stopped before the action so the countdown fires only once; e.g. with a
             ' total of 3723 the action runs on the 3723rd call.
-            If TimpScursInSecunde <= OraCurentaInSecunde Then
+            If CountdownSeconds <= ElapsedSeconds Then
                 Timer1.Enabled = False
                 AdvancedTimerEvents()
             End If
@@ -379,7 +379,7 @@ Partial Public Class Form1
                 WriteLog("User watching a missing file at: " & TextBox7.Text.Trim)
                 Timer1.Enabled = False
                 GetThemAllEnabled()
-                OraCurentaInSecunde = 0
+                ElapsedSeconds = 0
                 ToolStripProgressBar2.Value = 0
                 WriteLog("Timer forced a reset by software")
             End If
@@ -481,7 +481,7 @@ Partial Public Class Form1
         ' are zeroed so the next countdown starts from the beginning.
         Timer1.Enabled = False
         GetThemAllEnabled()
-        OraCurentaInSecunde = 0
+        ElapsedSeconds = 0
         ToolStripProgressBar2.Value = 0
         WriteLog("Timer reseted by user")
     End Sub

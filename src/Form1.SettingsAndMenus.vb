@@ -162,12 +162,12 @@ Partial Public Class Form1
 
     ''' <summary>
     ''' Returns the form to its idle state after an action finishes. It re-enables the controls,
-    ''' zeroes the OraCurentaInSecunde counter, hides the progress bar and its separator, and then
+    ''' zeroes the ElapsedSeconds counter, hides the progress bar and its separator, and then
     ''' calls GetProcessListToMe.
     ''' </summary>
     Private Sub CallThemAllBecauseItsDone()
         GetThemAllEnabled()
-        OraCurentaInSecunde = 0
+        ElapsedSeconds = 0
         ToolStripProgressBar2.Value = 0
         ToolStripProgressBar2.Visible = False
         ToolStripSeparator2.Visible = False

@@ -203,7 +203,7 @@ Partial Public Class Form1
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         'On Form Load
-        Dim TipulUserului() As String = Split(My.User.Name, "\")
+        Dim userNameParts() As String = Split(My.User.Name, "\")
 
         If UseTimersActionsInsteadOfWindowsActionsToolStripMenuItem.Checked Then
             GroupBox3.Enabled = True
@@ -243,7 +243,7 @@ Partial Public Class Form1
             ViewLogFileToolStripMenuItem.Enabled = False
         End If
 
-        WriteLog("Advanced Timer v" & String.Format("{0}", My.Application.Info.Version.ToString) & " initiated on user " & TipulUserului(1))
+        WriteLog("Advanced Timer v" & String.Format("{0}", My.Application.Info.Version.ToString) & " initiated on user " & userNameParts(1))
 
         ' Reading SecuOff with a default of True means a first run, with nothing stored, counts as
         ' a clean exit. False is left behind only when a previous start wrote it and CloseTimer,
@@ -284,7 +284,7 @@ Partial Public Class Form1
                 WriteLog("The Windows clock is running corectly.")
             End If
         End If
-        OraCurentaInSecunde = 0
+        ElapsedSeconds = 0
         ' For an online action file the state label is set to Unknown without reading the file;
         ' otherwise WorkWithDoActionFile processes the local file at once.
         If RadioButton18.Checked = True Then
@@ -349,19 +349,19 @@ Partial Public Class Form1
         ' When a folder path is set, its drive is checked before monitoring is toggled.
         If TextBox4.Text.Trim <> "" Then
             Try
-                Dim Checkfor16Bit As Boolean
+                Dim showNtfsWarning As Boolean
                 ' The first two characters are taken as the drive name, so C:\Data gives C: for
                 ' DriveInfo.
-                Dim oneDirtyIteration As String = Mid(TextBox4.Text.Trim, 1, 2)
-                Dim InfoDrive As New DriveInfo(oneDirtyIteration)
+                Dim driveName As String = Mid(TextBox4.Text.Trim, 1, 2)
+                Dim InfoDrive As New DriveInfo(driveName)
                 Dim sfs As String
                 sfs = (InfoDrive.DriveFormat)
                 If sfs = "NTFS" Then
-                    Checkfor16Bit = True
+                    showNtfsWarning = True
                     ' The stored option is text and is converted to Boolean on assignment; the
                     ' default of True applies when it was never saved.
-                    Checkfor16Bit = GetSetting(My.Application.Info.Title, "Options", "ShowNTFSWarning", CStr(Checkfor16Bit))
-                    If Checkfor16Bit Then
+                    showNtfsWarning = GetSetting(My.Application.Info.Title, "Options", "ShowNTFSWarning", CStr(showNtfsWarning))
+                    If showNtfsWarning Then
                         MsgBox("Advanced Timer detected a NTFS drive that you want to monitor!" & vbNewLine & vbNewLine & _
                                "By using this function (Monitor Folder) you understand and agree that this program" & vbNewLine & _
                                "can only monitor folder sizes on non-NTFS partitions and hard-drives. If your" & vbNewLine & _
@@ -585,16 +585,16 @@ Partial Public Class Form1
     ''' trims the padding. The title also goes into TextBox6, the box saved as ProcessTitleTo.
     ''' </summary>
     Private Sub ListBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListBox1.SelectedIndexChanged
-        Dim Kariera() As String
-        Kariera = Split(ListBox1.Text, "~")
-        TextBox6.Text = Kariera(2).Trim
+        Dim processFields() As String
+        processFields = Split(ListBox1.Text, "~")
+        TextBox6.Text = processFields(2).Trim
         ' The refresh control on the status strip is enabled only when the list itself is enabled.
         If ListBox1.Enabled Then
             ToolStripProgressBar1.Enabled = True
         End If
-        Label9.Text = Kariera(0).Trim
-        Label10.Text = Kariera(1).Trim
-        Label11.Text = Kariera(2).Trim
+        Label9.Text = processFields(0).Trim
+        Label10.Text = processFields(1).Trim
+        Label11.Text = processFields(2).Trim
     End Sub
 
     ''' <summary>
@@ -636,7 +636,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub VisitZentaLioDesignWebSiteToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles VisitGarvoNexWebSiteToolStripMenuItem.Click
+    Private Sub VisitGarvoNexWebSiteToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles VisitGarvoNexWebSiteToolStripMenuItem.Click
         ' Opens the product web page with the system's default handler for web addresses.
         Process.Start("https://www.vendor-site.example/products/advanced-timer")
     End Sub
