@@ -44,11 +44,10 @@ Partial Public Class Form1
                 ' LCase makes the extension test case-insensitive, so "Actions.XML" passes while
                 ' "actions.txt" is refused.
                 If LCase(Path.GetExtension(TextBox9.Text.Trim)) = ".xml" Then
-                    Dim FileName As String = TextBox9.Text.Trim()
                     ' The reader is closed however the read ends; malformed XML is logged, and
                     ' Label16 keeps what was read before the error.
                     Try
-                        Using reader As New XmlTextReader(FileName)
+                        Using reader As New XmlTextReader(TextBox9.Text.Trim())
                             ' With the resolver cleared, the reader does not fetch external resources that
                             ' the file refers to.
                             reader.XmlResolver = Nothing
@@ -93,8 +92,7 @@ Partial Public Class Form1
                         ' The download and the parse share one Try. A network failure or malformed
                         ' XML is logged, and Label16 keeps its previous value.
                         My.Computer.Network.DownloadFile(TextBox8.Text.Trim, My.Application.Info.DirectoryPath & "\syterio_doaction.xml")
-                        Dim FileName As String = My.Application.Info.DirectoryPath & "\syterio_doaction.xml"
-                        Using reader As New XmlTextReader(FileName)
+                        Using reader As New XmlTextReader(My.Application.Info.DirectoryPath & "\syterio_doaction.xml")
                             reader.XmlResolver = Nothing
                             Do While reader.Read()
                                 If reader.Name = "actnow" AndAlso reader.NodeType = XmlNodeType.Element Then
@@ -103,14 +101,13 @@ Partial Public Class Form1
                             Loop
                         End Using
                     Catch ioex As Exception
-                        WriteLog("An error occured while trying to download a remote SYTERIO_DoAction.XML file. The error reported by Advanced Timer is as follows: " & ioex.Message.ToString.Trim)
+                        WriteLog("An error occured while trying to download a remote SYTERIO_DoAction.XML file. The error reported by Advanced Timer is as follows: " & ioex.Message.Trim)
                     End Try
                 Else
                     WriteLog("Trying to download the new DoAction file from " & TextBox8.Text.Trim)
                     Try
                         My.Computer.Network.DownloadFile(TextBox8.Text.Trim, My.Application.Info.DirectoryPath & "\syterio_doaction.xml")
-                        Dim FileName As String = My.Application.Info.DirectoryPath & "\syterio_doaction.xml"
-                        Using reader As New XmlTextReader(FileName)
+                        Using reader As New XmlTextReader(My.Application.Info.DirectoryPath & "\syterio_doaction.xml")
                             reader.XmlResolver = Nothing
                             Do While reader.Read()
                                 If reader.Name = "actnow" AndAlso reader.NodeType = XmlNodeType.Element Then
@@ -119,7 +116,7 @@ Partial Public Class Form1
                             Loop
                         End Using
                     Catch ex As Exception
-                        WriteLog("An error occured while trying to download a remote SYTERIO_DoAction.XML file. The error reported by Advanced Timer is as follows: " & ex.Message.ToString.Trim)
+                        WriteLog("An error occured while trying to download a remote SYTERIO_DoAction.XML file. The error reported by Advanced Timer is as follows: " & ex.Message.Trim)
                         ' Only this branch marks the window title, and each failure appends
                         ' another " [ERROR!]".
                         Me.Text = Me.Text & " [ERROR!]"

@@ -218,9 +218,7 @@ Partial Public Class Form1
                     ' With CheckBox3 checked, the text in TextBox10 is passed as command-line
                     ' arguments; otherwise the file is started with no arguments.
                     If CheckBox3.Checked = True Then
-                        Dim proc As System.Diagnostics.Process
-                        proc = System.Diagnostics.Process.Start(TextBox3.Text.Trim, TextBox10.Text.Trim)
-                        proc?.Dispose()
+                        System.Diagnostics.Process.Start(TextBox3.Text.Trim, TextBox10.Text.Trim)?.Dispose()
 
                     ElseIf CheckBox3.Checked = False Then
                         System.Diagnostics.Process.Start(TextBox3.Text.Trim)?.Dispose()
@@ -312,7 +310,7 @@ Partial Public Class Form1
                 ProcNot = False
                 For cntr = 0 To ListBox1.Items.Count - 1
                     Dim ListCurrenItem As String = ListBox1.Items(cntr).ToString
-                    Dim tokensCurentItem() As String = ListCurrenItem.Split(New Char() {CChar("~")})
+                    Dim tokensCurentItem() As String = ListCurrenItem.Split(New Char() {"~"c})
                     If Label9.Text = tokensCurentItem(0).Trim And Label10.Text = tokensCurentItem(1).Trim And
                         Label11.Text = tokensCurentItem(2).Trim Then
                         ProcNot = True
@@ -327,7 +325,7 @@ Partial Public Class Form1
                 ProcNot = True
                 For cntr = 0 To ListBox1.Items.Count - 1
                     Dim ListCurrenItem As String = ListBox1.Items(cntr).ToString
-                    Dim tokensCurentItem() As String = ListCurrenItem.Split(New Char() {CChar("~")})
+                    Dim tokensCurentItem() As String = ListCurrenItem.Split(New Char() {"~"c})
                     If Label9.Text <> tokensCurentItem(0).Trim And Label10.Text = tokensCurentItem(1).Trim And _
                         Label11.Text = tokensCurentItem(2).Trim Then
                         ProcNot = False
@@ -342,7 +340,7 @@ Partial Public Class Form1
                 ProcNot = True
                 For cntr = 0 To ListBox1.Items.Count - 1
                     Dim ListCurrenItem As String = ListBox1.Items(cntr).ToString
-                    Dim tokensCurentItem() As String = ListCurrenItem.Split(New Char() {CChar("~")})
+                    Dim tokensCurentItem() As String = ListCurrenItem.Split(New Char() {"~"c})
                     If Label9.Text = tokensCurentItem(0).Trim And Label10.Text = tokensCurentItem(1).Trim And
                        tokensCurentItem(2).Trim = TextBox6.Text.Trim Then
                         ProcNot = False
@@ -360,7 +358,7 @@ Partial Public Class Form1
             If My.Computer.FileSystem.FileExists(FILE_NAME) Then
                 For cntr = 0 To ListBox1.Items.Count - 1
                     Dim ListCurrenItem As String = ListBox1.Items(cntr).ToString
-                    Dim tokensCurentItem() As String = ListCurrenItem.Split(New Char() {CChar("~")})
+                    Dim tokensCurentItem() As String = ListCurrenItem.Split(New Char() {"~"c})
                     ' E.g. a path ending in "report.txt" gives "report", which matches an item
                     ' whose second or third field is "report".
                     Dim fileNo As String = Path.GetFileNameWithoutExtension(TextBox7.Text.Trim)
@@ -395,7 +393,7 @@ Partial Public Class Form1
         ' The third space-separated word of Label7's text is copied into TextBox5 as a whole
         ' number; e.g. a text whose third word is "2048" sets TextBox5 to 2048. A text with fewer
         ' than three words, or a non-numeric third word, throws.
-        Dim tokens() As String = Label7.Text.Split(New Char() {CChar(" ")})
+        Dim tokens() As String = Label7.Text.Split(New Char() {" "c})
         TextBox5.Text = CLng(tokens(2))
     End Sub
 

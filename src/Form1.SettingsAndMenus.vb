@@ -135,7 +135,7 @@ Partial Public Class Form1
         Try
             Return Math.Abs((GetTime() - Now).TotalSeconds) > 1
         Catch ex As Exception
-            WriteLog("The Advanced Timer could not reach the time server: " & ex.Message.ToString.Trim)
+            WriteLog("The Advanced Timer could not reach the time server: " & ex.Message.Trim)
             Return False
         End Try
     End Function
@@ -146,7 +146,7 @@ Partial Public Class Form1
             TimeOfDay = time
         Catch ex As Exception
             MsgBox("The Advanced Timer encountered an error!" & vbCrLf & "Can not set the Windows clock.", MsgBoxStyle.Critical, "Error setting the Windows clock")
-            WriteLog("The Advanced Timer encountered an error while trying to set the Windows clock: " & ex.Message.ToString.Trim)
+            WriteLog("The Advanced Timer encountered an error while trying to set the Windows clock: " & ex.Message.Trim)
         End Try
     End Sub
 

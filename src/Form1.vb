@@ -54,13 +54,13 @@ Partial Public Class Form1
 
         SaveSetting(My.Application.Info.Title, "Settings", "DisplayMessage", CStr(RadioButton4.Checked))
         ' Text fields are trimmed before saving, so spaces typed at either end are not kept.
-        SaveSetting(My.Application.Info.Title, "Settings", "MessageToDisplay", CStr(TextBox1.Text.Trim))
+        SaveSetting(My.Application.Info.Title, "Settings", "MessageToDisplay", TextBox1.Text.Trim)
         SaveSetting(My.Application.Info.Title, "Settings", "TalkMessage", CStr(CheckBox2.Checked))
         SaveSetting(My.Application.Info.Title, "Settings", "PlaySomething", CStr(RadioButton5.Checked))
-        SaveSetting(My.Application.Info.Title, "Settings", "PlayPath", CStr(TextBox2.Text.Trim))
+        SaveSetting(My.Application.Info.Title, "Settings", "PlayPath", TextBox2.Text.Trim)
         SaveSetting(My.Application.Info.Title, "Settings", "RunaFile", CStr(RadioButton6.Checked))
-        SaveSetting(My.Application.Info.Title, "Settings", "RunWhatFilePath", CStr(TextBox3.Text.Trim))
-        SaveSetting(My.Application.Info.Title, "Settings", "RunWithFileArguments", CStr(TextBox10.Text.Trim))
+        SaveSetting(My.Application.Info.Title, "Settings", "RunWhatFilePath", TextBox3.Text.Trim)
+        SaveSetting(My.Application.Info.Title, "Settings", "RunWithFileArguments", TextBox10.Text.Trim)
         SaveSetting(My.Application.Info.Title, "Settings", "IsRunWithFileArguments", CStr(CheckBox3.Checked))
 
         ' Records which of the two action groups is active; the load code enables GroupBox3 or
@@ -75,8 +75,8 @@ Partial Public Class Form1
         SaveSetting(My.Application.Info.Title, "Settings", "ActionFileMonitor", CStr(MonitorTheActionFileToolStripMenuItem.Checked))
 
         SaveSetting(My.Application.Info.Title, "Settings", "FolderInfoOn", CStr(GroupBox7.Enabled))
-        SaveSetting(My.Application.Info.Title, "Settings", "FolderPath", CStr(TextBox4.Text.Trim))
-        SaveSetting(My.Application.Info.Title, "Settings", "FolderTargetSize", CStr(TextBox5.Text.Trim))
+        SaveSetting(My.Application.Info.Title, "Settings", "FolderPath", TextBox4.Text.Trim)
+        SaveSetting(My.Application.Info.Title, "Settings", "FolderTargetSize", TextBox5.Text.Trim)
         SaveSetting(My.Application.Info.Title, "Settings", "FolderSizeMetters", CStr(GroupBox8.Enabled))
         SaveSetting(My.Application.Info.Title, "Settings", "FSLessorEqual", CStr(RadioButton12.Checked))
         SaveSetting(My.Application.Info.Title, "Settings", "FSMoreorEqual", CStr(RadioButton13.Checked))
@@ -90,18 +90,18 @@ Partial Public Class Form1
         SaveSetting(My.Application.Info.Title, "Settings", "ProcessChgTitle", CStr(RadioButton15.Checked))
         ' The expected window title is saved untrimmed, unlike the other text boxes, so spaces at
         ' its ends are kept.
-        SaveSetting(My.Application.Info.Title, "Settings", "ProcessTitleTo", CStr(TextBox6.Text))
+        SaveSetting(My.Application.Info.Title, "Settings", "ProcessTitleTo", TextBox6.Text)
         SaveSetting(My.Application.Info.Title, "Settings", "ProcessStarts", CStr(CheckBox1.Checked))
         ' The Enabled states of the start path box and its browse button are saved separately,
         ' although CheckBox1_CheckedChanged normally sets them from CheckBox1.
         SaveSetting(My.Application.Info.Title, "Settings", "ProcesstoStartOn", CStr(TextBox7.Enabled))
-        SaveSetting(My.Application.Info.Title, "Settings", "ProcesstoStartPath", CStr(TextBox7.Text.Trim))
+        SaveSetting(My.Application.Info.Title, "Settings", "ProcesstoStartPath", TextBox7.Text.Trim)
         SaveSetting(My.Application.Info.Title, "Settings", "PickProcessPath", CStr(Button6.Enabled))
 
-        SaveSetting(My.Application.Info.Title, "Settings", "DoActionFilePath", CStr(TextBox9.Text.Trim))
+        SaveSetting(My.Application.Info.Title, "Settings", "DoActionFilePath", TextBox9.Text.Trim)
         ' ComboBox1 is saved by index, so the stored value is -1 when nothing is selected.
         SaveSetting(My.Application.Info.Title, "Settings", "WatchActNowValue", CStr(ComboBox1.SelectedIndex))
-        SaveSetting(My.Application.Info.Title, "Settings", "DoActionFileURL", CStr(TextBox8.Text.Trim))
+        SaveSetting(My.Application.Info.Title, "Settings", "DoActionFileURL", TextBox8.Text.Trim)
         SaveSetting(My.Application.Info.Title, "Settings", "DoActionFileURLState", CStr(TextBox8.Enabled))
         ' These two radio buttons decide at load whether the action file is read, and whether
         ' TextBox9 or TextBox8 controls whether ComboBox1 is enabled.
@@ -243,7 +243,7 @@ Partial Public Class Form1
             ViewLogFileToolStripMenuItem.Enabled = False
         End If
 
-        WriteLog("Advanced Timer v" & String.Format("{0}", My.Application.Info.Version.ToString) & " initiated on user " & userNameParts(1))
+        WriteLog("Advanced Timer v" & My.Application.Info.Version.ToString & " initiated on user " & userNameParts(1))
 
         ' Reading SecuOff with a default of True means a first run, with nothing stored, counts as
         ' a clean exit. False is left behind only when a previous start wrote it and CloseTimer,
@@ -259,11 +259,11 @@ Partial Public Class Form1
             ' shown once for that missed exit and again only if this session misses CloseTimer too.
             SaveSetting(My.Application.Info.Title, "Info", "SecuOff", CStr(False))
             WriteLog("Advanced Timer started in Safe Mode")
-            Text = "Advanced Timer v" & String.Format("{0}", My.Application.Info.Version.ToString) & " [Safe Mode]"
+            Text = "Advanced Timer v" & My.Application.Info.Version.ToString & " [Safe Mode]"
         Else
             ' Marks the session as running; CloseTimer flips the flag back to True.
             SaveSetting(My.Application.Info.Title, "Info", "SecuOff", CStr(False))
-            Text = "Advanced Timer v" & String.Format("{0}", My.Application.Info.Version.ToString)
+            Text = "Advanced Timer v" & My.Application.Info.Version.ToString
         End If
 
         ' The folder size is computed at startup only when Form2.CheckBox6 is checked and a folder
@@ -354,9 +354,7 @@ Partial Public Class Form1
                 ' DriveInfo.
                 Dim driveName As String = Mid(TextBox4.Text.Trim, 1, 2)
                 Dim InfoDrive As New DriveInfo(driveName)
-                Dim sfs As String
-                sfs = (InfoDrive.DriveFormat)
-                If sfs = "NTFS" Then
+                If InfoDrive.DriveFormat = "NTFS" Then
                     showNtfsWarning = True
                     ' The stored option is text and is converted to Boolean on assignment; the
                     ' default of True applies when it was never saved.
@@ -569,10 +567,8 @@ Partial Public Class Form1
     Private Sub GetProcessListToMe()
         On Error Resume Next
         Dim oneProcess As Process
-        Dim oneProcessHa() As Process
-        oneProcessHa = Process.GetProcesses
         ListBox1.Items.Clear()
-        For Each oneProcess In oneProcessHa
+        For Each oneProcess In Process.GetProcesses
             ListBox1.Items.Add(CStr(oneProcess.Id) & Space(5) & "~" & Space(5) & _
             oneProcess.ProcessName & Space(5) & "~" & Space(5) & oneProcess.MainWindowTitle)
         Next

@@ -60,7 +60,7 @@ Public Class Form2
                 regKey_.Close()
             End If
         Catch ex As Exception
-            WriteLog("Error found and reported: " & ex.Message.ToString.Trim)
+            WriteLog("Error found and reported: " & ex.Message.Trim)
         End Try
     End Sub
     'This sub saves all my Advanced Settings.
