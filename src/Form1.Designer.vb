@@ -17,7 +17,7 @@ Partial Class Form1
         Me.OptionsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.SettingsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripMenuItem4 = New System.Windows.Forms.ToolStripSeparator()
-        Me.AtomicClickSyncToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.AtomicClockSyncToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ShowCurrentTimeToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.StartWindowsCalculatorToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripMenuItem5 = New System.Windows.Forms.ToolStripSeparator()
@@ -38,7 +38,7 @@ Partial Class Form1
         Me.MonitorAProcessToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.MonitorTheActionFileToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripSeparator1 = New System.Windows.Forms.ToolStripSeparator()
-        Me.ToolStripProgressBar1 = New System.Windows.Forms.ToolStripButton()
+        Me.RefreshProcessListToolStripButton = New System.Windows.Forms.ToolStripButton()
         Me.ToolStripSeparator2 = New System.Windows.Forms.ToolStripSeparator()
         Me.ToolStripProgressBar2 = New System.Windows.Forms.ToolStripProgressBar()
         Me.TabControl1 = New System.Windows.Forms.TabControl()
@@ -195,7 +195,7 @@ Partial Class Form1
         '
         'OptionsToolStripMenuItem
         '
-        Me.OptionsToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.SettingsToolStripMenuItem, Me.ToolStripMenuItem4, Me.AtomicClickSyncToolStripMenuItem, Me.ShowCurrentTimeToolStripMenuItem, Me.StartWindowsCalculatorToolStripMenuItem, Me.ToolStripMenuItem5, Me.AttachTimerToProcessToolStripMenuItem, Me.GenerateTemplateDoActionFileToolStripMenuItem})
+        Me.OptionsToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.SettingsToolStripMenuItem, Me.ToolStripMenuItem4, Me.AtomicClockSyncToolStripMenuItem, Me.ShowCurrentTimeToolStripMenuItem, Me.StartWindowsCalculatorToolStripMenuItem, Me.ToolStripMenuItem5, Me.AttachTimerToProcessToolStripMenuItem, Me.GenerateTemplateDoActionFileToolStripMenuItem})
         Me.OptionsToolStripMenuItem.Name = "OptionsToolStripMenuItem"
         Me.OptionsToolStripMenuItem.Size = New System.Drawing.Size(61, 20)
         Me.OptionsToolStripMenuItem.Text = "&Options"
@@ -214,14 +214,14 @@ Partial Class Form1
         Me.ToolStripMenuItem4.Name = "ToolStripMenuItem4"
         Me.ToolStripMenuItem4.Size = New System.Drawing.Size(338, 6)
         '
-        'AtomicClickSyncToolStripMenuItem
+        'AtomicClockSyncToolStripMenuItem
         '
-        Me.AtomicClickSyncToolStripMenuItem.Image = Global.Advanced_Timer.My.Resources.Resources.Clock
-        Me.AtomicClickSyncToolStripMenuItem.Name = "AtomicClickSyncToolStripMenuItem"
-        Me.AtomicClickSyncToolStripMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.A), System.Windows.Forms.Keys)
-        Me.AtomicClickSyncToolStripMenuItem.Size = New System.Drawing.Size(341, 22)
-        Me.AtomicClickSyncToolStripMenuItem.Text = "&Atomic Clock Sync"
-        Me.AtomicClickSyncToolStripMenuItem.ToolTipText = "CTRL+A"
+        Me.AtomicClockSyncToolStripMenuItem.Image = Global.Advanced_Timer.My.Resources.Resources.Clock
+        Me.AtomicClockSyncToolStripMenuItem.Name = "AtomicClockSyncToolStripMenuItem"
+        Me.AtomicClockSyncToolStripMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.A), System.Windows.Forms.Keys)
+        Me.AtomicClockSyncToolStripMenuItem.Size = New System.Drawing.Size(341, 22)
+        Me.AtomicClockSyncToolStripMenuItem.Text = "&Atomic Clock Sync"
+        Me.AtomicClockSyncToolStripMenuItem.ToolTipText = "CTRL+A"
         '
         'ShowCurrentTimeToolStripMenuItem
         '
@@ -320,7 +320,7 @@ Partial Class Form1
         '
         'ToolStrip1
         '
-        Me.ToolStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripButton1, Me.ToolStripDropDownButton1, Me.ToolStripSeparator1, Me.ToolStripProgressBar1, Me.ToolStripSeparator2, Me.ToolStripProgressBar2})
+        Me.ToolStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripButton1, Me.ToolStripDropDownButton1, Me.ToolStripSeparator1, Me.RefreshProcessListToolStripButton, Me.ToolStripSeparator2, Me.ToolStripProgressBar2})
         Me.ToolStrip1.Location = New System.Drawing.Point(0, 24)
         Me.ToolStrip1.Name = "ToolStrip1"
         Me.ToolStrip1.Size = New System.Drawing.Size(556, 25)
@@ -394,14 +394,14 @@ Partial Class Form1
         Me.ToolStripSeparator1.Name = "ToolStripSeparator1"
         Me.ToolStripSeparator1.Size = New System.Drawing.Size(6, 25)
         '
-        'ToolStripProgressBar1
+        'RefreshProcessListToolStripButton
         '
-        Me.ToolStripProgressBar1.Enabled = False
-        Me.ToolStripProgressBar1.Image = Global.Advanced_Timer.My.Resources.Resources.undo_16
-        Me.ToolStripProgressBar1.ImageTransparentColor = System.Drawing.Color.Magenta
-        Me.ToolStripProgressBar1.Name = "ToolStripProgressBar1"
-        Me.ToolStripProgressBar1.Size = New System.Drawing.Size(130, 22)
-        Me.ToolStripProgressBar1.Text = "&Refresh Process List"
+        Me.RefreshProcessListToolStripButton.Enabled = False
+        Me.RefreshProcessListToolStripButton.Image = Global.Advanced_Timer.My.Resources.Resources.undo_16
+        Me.RefreshProcessListToolStripButton.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.RefreshProcessListToolStripButton.Name = "RefreshProcessListToolStripButton"
+        Me.RefreshProcessListToolStripButton.Size = New System.Drawing.Size(130, 22)
+        Me.RefreshProcessListToolStripButton.Text = "&Refresh Process List"
         '
         'ToolStripSeparator2
         '
@@ -1406,7 +1406,7 @@ Partial Class Form1
     End Sub
 
     Friend WithEvents AboutTheTimerToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents AtomicClickSyncToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AtomicClockSyncToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents AttachTimerToProcessToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Button5 As System.Windows.Forms.Button
     Friend WithEvents Button7 As System.Windows.Forms.Button

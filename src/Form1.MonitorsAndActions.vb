@@ -89,7 +89,7 @@ Partial Public Class Form1
     Friend WithEvents TextBox7 As TextBox
     Friend WithEvents Timer1 As System.Windows.Forms.Timer
     Friend WithEvents ListBox1 As ListBox
-    Friend WithEvents ToolStripProgressBar1 As ToolStripButton
+    Friend WithEvents RefreshProcessListToolStripButton As ToolStripButton
     Friend WithEvents HelpToolStripMenuItem As ToolStripMenuItem
     Friend WithEvents ViewLogFileToolStripMenuItem As ToolStripMenuItem
     Friend WithEvents ToolStripSeparator2 As ToolStripSeparator
@@ -416,7 +416,7 @@ Partial Public Class Form1
         TextBox7.Enabled = False
         Button6.Enabled = False
         ToolStripDropDownButton1.Enabled = False
-        ToolStripProgressBar1.Enabled = False
+        RefreshProcessListToolStripButton.Enabled = False
         OptionsToolStripMenuItem.Enabled = False
         ListBox1.Visible = False
         GetThemAllUnabledTrue = True
@@ -451,8 +451,8 @@ Partial Public Class Form1
         End If
         ToolStripDropDownButton1.Enabled = True
         OptionsToolStripMenuItem.Enabled = True
-        ' ToolStripProgressBar1 is re-enabled only when TabPage3 has focus.
-        If TabPage3.Focused = True Then ToolStripProgressBar1.Enabled = True
+        ' RefreshProcessListToolStripButton is re-enabled only when TabPage3 has focus.
+        If TabPage3.Focused = True Then RefreshProcessListToolStripButton.Enabled = True
         ListBox1.Visible = True
         HelpToolStripMenuItem.Enabled = True
         ViewLogFileToolStripMenuItem.Enabled = True

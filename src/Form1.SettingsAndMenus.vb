@@ -91,7 +91,7 @@ Partial Public Class Form1
     ''' The clock is only changed when WindowsClockIncorrect returns True. In that case the time
     ''' from GetTime is passed straight to SetWindowsClock, and the result is both shown and logged.
     ''' </summary>
-    Private Sub AtomicClickSyncToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles AtomicClickSyncToolStripMenuItem.Click
+    Private Sub AtomicClockSyncToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles AtomicClockSyncToolStripMenuItem.Click
         WriteLog("User initiating Windows clock sync.")
         If WindowsClockIncorrect() = True Then
             SetWindowsClock(GetTime())

@@ -586,7 +586,7 @@ Partial Public Class Form1
         TextBox6.Text = processFields(2).Trim
         ' The refresh control on the status strip is enabled only when the list itself is enabled.
         If ListBox1.Enabled Then
-            ToolStripProgressBar1.Enabled = True
+            RefreshProcessListToolStripButton.Enabled = True
         End If
         Label9.Text = processFields(0).Trim
         Label10.Text = processFields(1).Trim
@@ -594,9 +594,9 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' ToolStripProgressBar1 serves as a refresh button: clicking it rebuilds the process list.
+    ''' Clicking RefreshProcessListToolStripButton rebuilds the process list.
     ''' </summary>
-    Private Sub ToolStripProgressBar1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripProgressBar1.Click
+    Private Sub RefreshProcessListToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RefreshProcessListToolStripButton.Click
         GetProcessListToMe()
     End Sub
 
@@ -604,13 +604,13 @@ Partial Public Class Form1
         ' Unless GetThemAllUnabledTrue is set, the refresh control is enabled only while the
         ' process tab is active.
         If Not GetThemAllUnabledTrue Then
-            ToolStripProgressBar1.Enabled = True
+            RefreshProcessListToolStripButton.Enabled = True
         End If
     End Sub
 
     Private Sub TabPage3_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TabPage3.Leave
         If Not GetThemAllUnabledTrue Then
-            ToolStripProgressBar1.Enabled = False
+            RefreshProcessListToolStripButton.Enabled = False
 
         End If
     End Sub

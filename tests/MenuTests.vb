@@ -78,7 +78,7 @@ Public Class MenuTests
     Public Sub ClockSyncSaysTheClockIsCorrectWhenTheServerAgrees()
         Dim form = StartForm1()
         ServeTime(TimeSpan.Zero)
-        form.AtomicClickSyncToolStripMenuItem.PerformClick()
+        form.AtomicClockSyncToolStripMenuItem.PerformClick()
         Assert.Equal({"No Sync Needed"}, Boxes)
         Assert.Contains("The Windows clock is running corectly.", Log())
     End Sub

@@ -78,7 +78,7 @@ Public Class MonitorTests
 
     ''' <summary>Chooses the process's line in the process list, as a click on it does.</summary>
     Private Shared Sub Choose(form As Form1, watched As Process)
-        form.ToolStripProgressBar1.PerformClick()
+        form.RefreshProcessListToolStripButton.PerformClick()
         form.ListBox1.SelectedIndex = form.ListBox1.Items.Cast(Of String).ToList().FindIndex(Function(line) line.StartsWith(watched.Id & " "))
     End Sub
 
